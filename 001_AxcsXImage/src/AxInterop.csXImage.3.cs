@@ -653,20 +653,20 @@ public partial class AxImageBox : AxHost
 	/// </summary>
 	public new event IImageBoxEvents_OnMouseMoveEventHandler OnMouseMove
 	{
-		add { a += value; }
-		remove { a -= value; }
+		add { OnMouseMoveEvent += value; }
+		remove { OnMouseMoveEvent -= value; }
 	}
 
 	public new event IImageBoxEvents_OnMouseUpEventHandler OnMouseUp
 	{
-		add { b += value; }
-		remove { b -= value; }
+		add { OnMouseUpEvent += value; }
+		remove { OnMouseUpEvent -= value; }
 	}
 
 	public new event IImageBoxEvents_OnMouseDownEventHandler OnMouseDown
 	{
-		add { c += value; }
-		remove { c -= value; }
+		add { OnMouseDownEvent += value; }
+		remove { OnMouseDownEvent -= value; }
 	}
 
 	/// <summary>
@@ -675,20 +675,20 @@ public partial class AxImageBox : AxHost
 	/// </summary>
 	public new event EventHandler OnClick
 	{
-		add { d += value; }
-		remove { d -= value; }
+		add { ClickEvent += value; }
+		remove { ClickEvent -= value; }
 	}
 
 	public new event EventHandler OnDblClick
 	{
-		add { f += value; }
-		remove { f -= value; }
+		add { DblClickEvent += value; }
+		remove { DblClickEvent -= value; }
 	}
 
 	public new event EventHandler OnScroll
 	{
-		add { g += value; }
-		remove { g -= value; }
+		add { ScrollEvent += value; }
+		remove { ScrollEvent -= value; }
 	}
 
 	/// <summary>
@@ -697,20 +697,20 @@ public partial class AxImageBox : AxHost
 	/// </summary>
 	public new event EventHandler OnAcquire
 	{
-		add { h += value; }
-		remove { h -= value; }
+		add { AcquireEvent += value; }
+		remove { AcquireEvent -= value; }
 	}
 
 	public new event EventHandler OnAcquireCancel
 	{
-		add { i += value; }
-		remove { i -= value; }
+		add { AcquireCancelEvent += value; }
+		remove { AcquireCancelEvent -= value; }
 	}
 
 	public new event EventHandler OnAcquireFinish
 	{
-		add { j += value; }
-		remove { j -= value; }
+		add { AcquireFinishEvent += value; }
+		remove { AcquireFinishEvent -= value; }
 	}
 
 	/// <summary>
@@ -718,14 +718,14 @@ public partial class AxImageBox : AxHost
 	/// </summary>
 	public new event EventHandler OnDragDrop
 	{
-		add { k += value; }
-		remove { k -= value; }
+		add { DragDropEvent += value; }
+		remove { DragDropEvent -= value; }
 	}
 
 	public new event EventHandler OnStartDragDrop
 	{
-		add { l += value; }
-		remove { l -= value; }
+		add { StartDragDropEvent += value; }
+		remove { StartDragDropEvent -= value; }
 	}
 }
 

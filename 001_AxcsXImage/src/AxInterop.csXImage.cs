@@ -29,6 +29,12 @@ namespace AxcsXImage
 		private EventHandler ResetEvent;
 		private EventHandler ClickEvent;
 		private EventHandler DblClickEvent;
+		private EventHandler ScrollEvent;
+		private EventHandler AcquireEvent;
+		private EventHandler AcquireCancelEvent;
+		private EventHandler AcquireFinishEvent;
+		private EventHandler DragDropEvent;
+		private EventHandler StartDragDropEvent;
 		private EventHandler FontChangedEvent;
 		private EventHandler CursorChangedEvent;
 		private EventHandler EnabledChangedEvent;
@@ -58,7 +64,7 @@ namespace AxcsXImage
 					throw new AxHost.InvalidActiveXStateException("TextFont", AxHost.ActiveXInvokeKind.PropertyGet);
 				// The native font comes back as a COM font and is turned into a managed Font on
 				// every read, so two reads give two separate Font objects.
-				return (System.Drawing.Font)AxHost.GetFontFromIFont(ocx.TextFont);
+				return (System.Drawing.Font)AxHost.GetFontFromIFont(ocx.get_TextFont());
 			}
 			set
 			{

@@ -724,68 +724,68 @@ namespace AxcsXImage
         }
         
         internal void RaiseOnOnMouseMove(object sender, IImageBoxEvents_OnMouseMoveEvent e) {
-            if ((this.a != null)) {
-                this.a(sender, e);
+            if ((this.OnMouseMoveEvent != null)) {
+                this.OnMouseMoveEvent(sender, e);
             }
         }
 
         internal void RaiseOnOnMouseUp(object sender, IImageBoxEvents_OnMouseUpEvent e) {
-            if ((this.b != null)) {
-                this.b(sender, e);
+            if ((this.OnMouseUpEvent != null)) {
+                this.OnMouseUpEvent(sender, e);
             }
         }
 
         internal void RaiseOnOnMouseDown(object sender, IImageBoxEvents_OnMouseDownEvent e) {
-            if ((this.c != null)) {
-                this.c(sender, e);
+            if ((this.OnMouseDownEvent != null)) {
+                this.OnMouseDownEvent(sender, e);
             }
         }
 
         internal void RaiseOnOnClick(object sender, System.EventArgs e) {
-            if ((this.d != null)) {
-                this.d(sender, e);
+            if ((this.ClickEvent != null)) {
+                this.ClickEvent(sender, e);
             }
         }
 
         internal void RaiseOnOnDblClick(object sender, System.EventArgs e) {
-            if ((this.f != null)) {
-                this.f(sender, e);
+            if ((this.DblClickEvent != null)) {
+                this.DblClickEvent(sender, e);
             }
         }
 
         internal void RaiseOnOnScroll(object sender, System.EventArgs e) {
-            if ((this.g != null)) {
-                this.g(sender, e);
+            if ((this.ScrollEvent != null)) {
+                this.ScrollEvent(sender, e);
             }
         }
 
         internal void RaiseOnOnAcquire(object sender, System.EventArgs e) {
-            if ((this.h != null)) {
-                this.h(sender, e);
+            if ((this.AcquireEvent != null)) {
+                this.AcquireEvent(sender, e);
             }
         }
 
         internal void RaiseOnOnAcquireCancel(object sender, System.EventArgs e) {
-            if ((this.i != null)) {
-                this.i(sender, e);
+            if ((this.AcquireCancelEvent != null)) {
+                this.AcquireCancelEvent(sender, e);
             }
         }
 
         internal void RaiseOnOnAcquireFinish(object sender, System.EventArgs e) {
-            if ((this.j != null)) {
-                this.j(sender, e);
+            if ((this.AcquireFinishEvent != null)) {
+                this.AcquireFinishEvent(sender, e);
             }
         }
 
         internal void RaiseOnOnDragDrop(object sender, System.EventArgs e) {
-            if ((this.k != null)) {
-                this.k(sender, e);
+            if ((this.DragDropEvent != null)) {
+                this.DragDropEvent(sender, e);
             }
         }
 
         internal void RaiseOnOnStartDragDrop(object sender, System.EventArgs e) {
-            if ((this.l != null)) {
-                this.l(sender, e);
+            if ((this.StartDragDropEvent != null)) {
+                this.StartDragDropEvent(sender, e);
             }
         }
     }
