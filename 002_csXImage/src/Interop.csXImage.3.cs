@@ -93,7 +93,8 @@ namespace csXImage
                         this.m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
                     }
                     this.m_aEventSinkHelpers = null;
-                    // A failure here must not escape Dispose; the sinks are unadvised already.
+                    // Marshal.ReleaseComObject refuses an object that is not a COM object; the
+                    // sinks are unadvised already, so Dispose goes on.
                     try
                     {
                         Marshal.ReleaseComObject(this.m_ConnectionPoint);

@@ -31,9 +31,16 @@ Public Class HostTests
     End Sub
 
     <Fact>
-    Public Sub L2_ColoursCrossAsOleColours()
+    Public Sub L2_ClicksReachTheHostAndColoursCrossAsOleColours()
         Gui.Run(Sub()
                     Using lumix As New LUMIXControl()
+                        Dim log As String = ""
+                        AddHandler lumix.Click, Sub() log &= "Click;"
+                        AddHandler lumix.DblClick, Sub() log &= "DblClick;"
+                        For Each methode As String In {"OnClick", "OnDoubleClick"}
+                            GetType(Control).GetMethod(methode, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(lumix, {EventArgs.Empty})
+                        Next
+                        Assert.Equal("Click;DblClick;", log)
                         lumix.ForegroundColor = &HFF
                         Assert.Equal(Color.Red.ToArgb(), lumix.ForeColor.ToArgb())
                         lumix.BackColor = Color.Blue
