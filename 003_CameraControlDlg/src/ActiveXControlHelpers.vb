@@ -27,10 +27,8 @@ Friend Module ActiveXControlHelpers
         For Each kind As Control In ctl.Controls
             WireUpHandlers(kind, ValidationHandler)
         Next
-        If ValidationHandler.Target IsNot Nothing Then
-            Validierung.Remove(ValidationHandler.Target)
-            Validierung.Add(ValidationHandler.Target, ValidationHandler)
-        End If
+        Validierung.Remove(ValidationHandler.Target)
+        Validierung.Add(ValidationHandler.Target, ValidationHandler)
     End Sub
 
     ''' <summary>
