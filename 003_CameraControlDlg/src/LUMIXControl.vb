@@ -386,12 +386,13 @@ Public Class LUMIXControl
                         Start = i
 
                         If Start > 0 Then
-                            ReDim datei(datagram.Length - Start)
-                            Array.Copy(datagram, Start, datei, 0, datagram.Length - Start - 1)
+                            ReDim datei(datagram.Length - Start - 1)
+                            Array.Copy(datagram, Start, datei, 0, datagram.Length - Start)
                             ' Any start offset other than 167 raises Schlafbild with the offset as
-                            ' text.
+                            ' text, on the control's thread.
                             If Start <> 167 Then
-                                RaiseEvent Schlafbild(Start.ToString)
+                                Dim Nr As String = Start.ToString
+                                Me.BeginInvoke(Sub() RaiseEvent Schlafbild(Nr))
                             End If
                             ' The bytes go to the UI thread through ReportProgress, so the image
                             ' is decoded and shown on the control's thread.
@@ -418,6 +419,7 @@ Public Class LUMIXControl
             Try
                 ' At least two bytes are needed. An image that fails to decode clears the picture
                 ' instead of throwing out of the event.
+                If PictureBox1.Image IsNot Nothing Then PictureBox1.Image.Dispose()
                 If datei.GetUpperBound(0) > 0 Then
                     ms = New IO.MemoryStream(datei)
                     PictureBox1.Image = Image.FromStream(ms)
@@ -1068,6 +1070,8 @@ Fehler:
 
         ' The overlay bitmap is rebuilt at the new size. Earlier drawings are lost and g points to
         ' the new bitmap.
+        If g IsNot Nothing Then g.Dispose()
+        If bmp IsNot Nothing Then bmp.Dispose()
         bmp = New Bitmap(Meßfeld.Size.Width, Meßfeld.Size.Height)
         Meßfeld.Image = bmp
         g = Graphics.FromImage(Meßfeld.Image)

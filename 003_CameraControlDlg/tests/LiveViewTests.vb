@@ -46,11 +46,14 @@ Public Class LiveViewTests
                         b.Lumix.LiveViewStart("127.0.0.1", port.ToString())
                         Assert.True(Zeigt(b, port, 167, New Size(320, 240)))
                         Assert.Equal(New Size(320, 240), b.Lumix.Ganzbild)
+                        Dim erstes As Image = CType(b.Teil("PictureBox1"), PictureBox).Image
                         Anhalten(b, port)
 
                         b.Lumix.LiveViewStart("127.0.0.1", port.ToString())
                         Assert.True(Zeigt(b, port, 167, New Size(400, 300)))
                         Assert.Equal(New Size(400, 300), b.Lumix.Ganzbild)
+                        ' A replaced frame is disposed: reading its size throws.
+                        Assert.Throws(Of ArgumentException)(Function() erstes.Width)
                         Anhalten(b, port)
                     End Using
                 End Sub)
@@ -62,7 +65,7 @@ Public Class LiveViewTests
                     Using b As New Bediener()
                         Dim port As Integer = FreierPort()
                         Dim gemeldet As New Concurrent.ConcurrentQueue(Of String)
-                        AddHandler b.Lumix.Schlafbild, Sub(nr As String) gemeldet.Enqueue(nr)
+                        AddHandler b.Lumix.Schlafbild, Sub(nr As String) gemeldet.Enqueue(nr & If(b.Lumix.InvokeRequired, " off the control's thread", ""))
                         b.Lumix.LiveViewStart("127.0.0.1", port.ToString())
                         Assert.True(Zeigt(b, port, 167, New Size(320, 240)))
                         Assert.Empty(gemeldet)
