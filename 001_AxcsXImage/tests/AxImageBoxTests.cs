@@ -16,7 +16,7 @@ public class AxImageBoxTests
         typeof(AxImageBox).GetField("ocx", BindingFlags.Instance | BindingFlags.NonPublic).SetValue(box, control.Control);
 
     [Fact]
-    public void W2_AMemberCalledBeforeAControlIsAttachedThrowsNamingIt()
+    public void AMemberCalledBeforeAControlIsAttachedThrowsNamingIt()
     {
         var e = Assert.Throws<AxHost.InvalidActiveXStateException>(() => box.JPEGQuality = 80);
         Assert.Contains("JPEGQuality", e.ToString());
@@ -24,7 +24,7 @@ public class AxImageBoxTests
     }
 
     [Fact]
-    public void W2_APropertySetThroughTheWrapperIsWhatTheControlHolds()
+    public void APropertySetThroughTheWrapperIsWhatTheControlHolds()
     {
         Attach();
         box.JPEGQuality = 85;
@@ -34,7 +34,7 @@ public class AxImageBoxTests
     }
 
     [Fact]
-    public void W3_MethodsAndIndexedAccessorsReachTheControlWithTheirArguments()
+    public void MethodsAndIndexedAccessorsReachTheControlWithTheirArguments()
     {
         Attach();
         box.ResizeImage(640, 480);
@@ -45,7 +45,7 @@ public class AxImageBoxTests
     }
 
     [Fact]
-    public void W4_ControlEventsReachTheirHandlers()
+    public void ControlEventsReachTheirHandlers()
     {
         var seen = new List<string>();
         box.OnMouseDown += (s, e) => seen.Add($"down {e.button} {e.shiftState} {e.x} {e.y}");
@@ -60,7 +60,7 @@ public class AxImageBoxTests
     }
 
     [Fact]
-    public void W1_ShowAboutBoxReachesTheControl()
+    public void ShowAboutBoxReachesTheControl()
     {
         Attach();
         box.ShowAboutBox();

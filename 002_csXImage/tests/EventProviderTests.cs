@@ -40,7 +40,7 @@ public class EventProviderTests
     }
 
     [Fact]
-    public void X2_EachHandlerGetsItsOwnSinkAndRemovalUnadvisesOnlyThatOne()
+    public void EachHandlerGetsItsOwnSinkAndRemovalUnadvisesOnlyThatOne()
     {
         var container = new Container();
         var provider = new IImageBoxEvents_EventProvider(container);

@@ -13,7 +13,7 @@ Public Class HostTests
     End Function
 
     <Fact>
-    Public Sub L1_RegisterWritesAndUnregisterRemovesTheControlKeys()
+    Public Sub RegisterWritesAndUnregisterRemovesTheControlKeys()
         Dim pfad As String = "CLSID\{" & LUMIXControl.ClassId & "}"
         Aufruf(GetType(ComRegisterFunctionAttribute)).Invoke(Nothing, {GetType(LUMIXControl)})
         Using clsid As RegistryKey = Registry.ClassesRoot.OpenSubKey(pfad)
@@ -31,7 +31,7 @@ Public Class HostTests
     End Sub
 
     <Fact>
-    Public Sub L2_ClicksReachTheHostAndColoursCrossAsOleColours()
+    Public Sub ClicksReachTheHostAndColoursCrossAsOleColours()
         Gui.Run(Sub()
                     Using lumix As New LUMIXControl()
                         Dim log As String = ""
@@ -56,7 +56,7 @@ Public Class HostTests
     End Sub
 
     <Fact>
-    Public Sub L2_ValidationRunsOnceFocusHasLeftTheWholeControl()
+    Public Sub ValidationRunsOnceFocusHasLeftTheWholeControl()
         Gui.Run(Sub()
                     Dim log As String = ""
                     Dim abbrechen As Boolean = False

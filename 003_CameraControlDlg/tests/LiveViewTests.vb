@@ -39,7 +39,7 @@ Public Class LiveViewTests
     End Sub
 
     <Fact>
-    Public Sub L4_FramesAreShownAndStopFreesThePortForANewStart()
+    Public Sub FramesAreShownAndStopFreesThePortForANewStart()
         Gui.Run(Sub()
                     Using b As New Bediener()
                         Dim port As Integer = FreierPort()
@@ -60,7 +60,7 @@ Public Class LiveViewTests
     End Sub
 
     <Fact>
-    Public Sub L4_AnotherHeaderLengthRaisesSchlafbildWithTheOffset()
+    Public Sub AnotherHeaderLengthRaisesSchlafbildWithTheOffset()
         Gui.Run(Sub()
                     Using b As New Bediener()
                         Dim port As Integer = FreierPort()
@@ -77,7 +77,7 @@ Public Class LiveViewTests
     End Sub
 
     <Fact>
-    Public Sub L4_AnUnreadableAddressOrPortThrowsToTheCaller()
+    Public Sub AnUnreadableAddressOrPortThrowsToTheCaller()
         Gui.Run(Sub()
                     Using b As New Bediener()
                         Assert.Throws(Of FormatException)(Sub() b.Lumix.LiveViewStart("kamera", "5600"))

@@ -18,7 +18,7 @@ Public Class MessungTests
     End Function
 
     <Fact>
-    Public Sub L3_SettingsKeepWhatTheHostSets()
+    Public Sub SettingsKeepWhatTheHostSets()
         Gui.Run(Sub()
                     Using b As New Bediener()
                         b.Lumix.Maßstab = 200
@@ -35,7 +35,7 @@ Public Class MessungTests
     End Sub
 
     <Fact>
-    Public Sub L5_LengthLinesShowTheirLengthsRatioAndAnglesAndAreCopied()
+    Public Sub LengthLinesShowTheirLengthsRatioAndAnglesAndAreCopied()
         Gui.Run(Sub()
                     Using b As New Bediener()
                         b.Klick("PictureBox1", MouseButtons.Middle, 300, 300)
@@ -64,7 +64,7 @@ Public Class MessungTests
     End Sub
 
     <Fact>
-    Public Sub L5_AVerticalLineGetsItsAngleAndLengthsUnder1mmShowInMicrometres()
+    Public Sub AVerticalLineGetsItsAngleAndLengthsUnder1mmShowInMicrometres()
         Gui.Run(Sub()
                     Using b As New Bediener()
                         b.Klick("PictureBox1", MouseButtons.Middle, 300, 300)
@@ -87,7 +87,7 @@ Public Class MessungTests
     End Sub
 
     <Fact>
-    Public Sub L6_ThreeClicksGiveTheCircumcircleDrawnShownAndCopied()
+    Public Sub ThreeClicksGiveTheCircumcircleDrawnShownAndCopied()
         Gui.Run(Sub()
                     Using b As New Bediener()
                         Massstab(b, 0.25)
@@ -110,7 +110,7 @@ Public Class MessungTests
     End Sub
 
     <Fact>
-    Public Sub L6_HorizontalSideCollinearPointsAndTheFourthClick()
+    Public Sub HorizontalSideCollinearPointsAndTheFourthClick()
         Gui.Run(Sub()
                     Using b As New Bediener()
                         Massstab(b, 0.25)
@@ -136,7 +136,7 @@ Public Class MessungTests
     End Sub
 
     <Fact>
-    Public Sub L7_ModesExcludeEachOtherAndTheClicksSwitchThem()
+    Public Sub ModesExcludeEachOtherAndTheClicksSwitchThem()
         Gui.Run(Sub()
                     Using b As New Bediener()
                         b.Klick("chkStrecke")
@@ -164,7 +164,7 @@ Public Class MessungTests
     End Sub
 
     <Fact>
-    Public Sub L8_TheZoomFrameIsDrawnScaledMirroredAndDashed()
+    Public Sub TheZoomFrameIsDrawnScaledMirroredAndDashed()
         Gui.Run(Sub()
                     Using b As New Bediener()
                         Dim picture As PictureBox = CType(b.Teil("PictureBox1"), PictureBox)
