@@ -404,7 +404,6 @@ public partial class AxImageBox : AxHost
 		/// </summary>
 		public virtual double get_TwainResAllowedValue(int index)
 		{
-			double result;
 			if (this.ocx == null)
 			{
 				throw new AxHost.InvalidActiveXStateException("get_TwainResAllowedValue", AxHost.ActiveXInvokeKind.MethodInvoke);
@@ -412,9 +411,7 @@ public partial class AxImageBox : AxHost
 			// The control's value goes through float before widening to double, so only single
 			// precision survives. For example, a value of 0.1 comes back as about
 			// 0.100000001490116, while whole numbers such as 300 are exact.
-			double d = (double)((float)this.ocx.get_TwainResAllowedValue(index));
-			result = d;
-			return result;
+			return (float)this.ocx.get_TwainResAllowedValue(index);
 		}
 
 		public virtual void UnloadTwainDevice()
@@ -432,14 +429,11 @@ public partial class AxImageBox : AxHost
 		/// </summary>
 		public virtual int ImageCountBinary2(object oLEInput)
 		{
-			int result;
 			if (this.ocx == null)
 			{
 				throw new AxHost.InvalidActiveXStateException("ImageCountBinary2", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			int i = this.ocx.ImageCountBinary2(oLEInput);
-			result = i;
-			return result;
+			return this.ocx.ImageCountBinary2(oLEInput);
 		}
 
 		public virtual void NewAlpha(int value)
@@ -475,14 +469,11 @@ public partial class AxImageBox : AxHost
 		/// </summary>
 		public virtual int get_AlphaPixel(int x, int y)
 		{
-			int result;
 			if (this.ocx == null)
 			{
 				throw new AxHost.InvalidActiveXStateException("get_AlphaPixel", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			int i = this.ocx.get_AlphaPixel(x, y);
-			result = i;
-			return result;
+			return this.ocx.get_AlphaPixel(x, y);
 		}
 
 		public virtual void set_AlphaPixel(int x, int y, int value)
@@ -531,14 +522,11 @@ public partial class AxImageBox : AxHost
 		/// </summary>
 		public virtual string RealToRational(double value)
 		{
-			string result;
 			if (this.ocx == null)
 			{
 				throw new AxHost.InvalidActiveXStateException("RealToRational", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			string str = this.ocx.RealToRational(value);
-			result = str;
-			return result;
+			return this.ocx.RealToRational(value);
 		}
 
 		/// <summary>
@@ -547,14 +535,11 @@ public partial class AxImageBox : AxHost
 		/// </summary>
 		public virtual string WriteBase64(TxGraphicsFormat format)
 		{
-			string result;
 			if (this.ocx == null)
 			{
 				throw new AxHost.InvalidActiveXStateException("WriteBase64", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			string str = this.ocx.WriteBase64(format);
-			result = str;
-			return result;
+			return this.ocx.WriteBase64(format);
 		}
 
 		public virtual void ReadBase64(string base64Input)
@@ -603,14 +588,11 @@ public partial class AxImageBox : AxHost
 		/// </summary>
 		public virtual bool OpenPDFDialog()
 		{
-			bool result;
 			if (this.ocx == null)
 			{
 				throw new AxHost.InvalidActiveXStateException("OpenPDFDialog", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			bool b = this.ocx.OpenPDFDialog();
-			result = b;
-			return result;
+			return this.ocx.OpenPDFDialog();
 		}
 
 		public virtual void OpenPDFFromURL(string uRL)
@@ -636,14 +618,11 @@ public partial class AxImageBox : AxHost
 		/// </summary>
 		public virtual string get_FFO_Scene(int index)
 		{
-			string result;
 			if (this.ocx == null)
 			{
 				throw new AxHost.InvalidActiveXStateException("get_FFO_Scene", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			string str = this.ocx.get_FFO_Scene(index);
-			result = str;
-			return result;
+			return this.ocx.get_FFO_Scene(index);
 		}
 
 	/// <summary>

@@ -35,8 +35,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FFO_SceneAdd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.FFO_SceneAdd(scene);
-            return returnValue;
+            return this.ocx.FFO_SceneAdd(scene);
         }
         
         public virtual void FFO_SceneDelete(int index) {
@@ -73,8 +72,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_FFO_SubjectCode", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string returnValue = this.ocx.get_FFO_SubjectCode(index);
-            return returnValue;
+            return this.ocx.get_FFO_SubjectCode(index);
         }
         
         public virtual void set_FFO_SubjectCode(int index, string value) {
@@ -88,8 +86,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FFO_SubjectCodeAdd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.FFO_SubjectCodeAdd(code);
-            return returnValue;
+            return this.ocx.FFO_SubjectCodeAdd(code);
         }
         
         public virtual void FFO_SubjectCodeDelete(int index) {
@@ -128,8 +125,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DetectBorder", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.DetectBorder();
-            return returnValue;
+            return this.ocx.DetectBorder();
         }
         
         public virtual void AutoCrop() {
@@ -169,16 +165,14 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FTPImage", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.FTPImage(fileName, hostName, fileType);
-            return returnValue;
+            return this.ocx.FTPImage(fileName, hostName, fileType);
         }
         
         public virtual bool SelectTwainDeviceByName(string name) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelectTwainDeviceByName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.SelectTwainDeviceByName(name);
-            return returnValue;
+            return this.ocx.SelectTwainDeviceByName(name);
         }
         
         public virtual void XMPClear() {
@@ -222,8 +216,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ImageCount", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.ImageCount(fileName);
-            return returnValue;
+            return this.ocx.ImageCount(fileName);
         }
         
         /// <summary>
@@ -234,16 +227,14 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ImageCountBinary", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.ImageCountBinary(format, oLEInput);
-            return returnValue;
+            return this.ocx.ImageCountBinary(format, oLEInput);
         }
         
         public virtual bool get_TwainFileFormatAllowed(csXImage.TxTwainFileFormat fileType) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_TwainFileFormatAllowed", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.get_TwainFileFormatAllowed(fileType);
-            return returnValue;
+            return this.ocx.get_TwainFileFormatAllowed(fileType);
         }
         
         public virtual void AcquireToFile(string fileName) {
@@ -269,8 +260,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PaletteEntry", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            uint returnValue = this.ocx.get_PaletteEntry(index);
-            return System.Windows.Forms.AxHost.GetColorFromOleColor(returnValue);
+            return System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.get_PaletteEntry(index));
         }
         
         /// <summary>
@@ -294,8 +284,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ColorIndex", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.ColorIndex(color);
-            return returnValue;
+            return this.ocx.ColorIndex(color);
         }
         
         /// <summary>
@@ -306,8 +295,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FindUnusedColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.FindUnusedColor();
-            return returnValue;
+            return this.ocx.FindUnusedColor();
         }
         
         /// <summary>
@@ -318,8 +306,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CopyBinaryFromURL", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            object returnValue = this.ocx.CopyBinaryFromURL(uRL);
-            return returnValue;
+            return this.ocx.CopyBinaryFromURL(uRL);
         }
         
         /// <summary>
@@ -330,8 +317,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PixelArray", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            object returnValue = this.ocx.get_PixelArray(row);
-            return returnValue;
+            return this.ocx.get_PixelArray(row);
         }
         
         /// <summary>
@@ -370,16 +356,14 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("WriteTIFDialog", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.WriteTIFDialog();
-            return returnValue;
+            return this.ocx.WriteTIFDialog();
         }
         
         public virtual bool WritePDFDialog() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("WritePDFDialog", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.WritePDFDialog();
-            return returnValue;
+            return this.ocx.WritePDFDialog();
         }
         
         /// <summary>
@@ -390,8 +374,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("GetPixelColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            uint returnValue = this.ocx.GetPixelColor(x, y);
-            return System.Windows.Forms.AxHost.GetColorFromOleColor(returnValue);
+            return System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.GetPixelColor(x, y));
         }
         
         public virtual void HLSAdjust(double hue, double lightness, double saturation) {
@@ -409,8 +392,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("HLSToRGB", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            uint returnValue = this.ocx.HLSToRGB(hue, lightness, saturation);
-            return System.Windows.Forms.AxHost.GetColorFromOleColor(returnValue);
+            return System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.HLSToRGB(hue, lightness, saturation));
         }
         
         /// <summary>
@@ -421,24 +403,21 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RGBToHue", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double returnValue = ((double)(this.ocx.RGBToHue(color)));
-            return returnValue;
+            return this.ocx.RGBToHue(color);
         }
         
         public virtual double RGBToLightness(uint color) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RGBToLightness", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double returnValue = ((double)(this.ocx.RGBToLightness(color)));
-            return returnValue;
+            return this.ocx.RGBToLightness(color);
         }
         
         public virtual double RGBToSaturation(uint color) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RGBToSaturation", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double returnValue = ((double)(this.ocx.RGBToSaturation(color)));
-            return returnValue;
+            return this.ocx.RGBToSaturation(color);
         }
         
         /// <summary>
@@ -492,16 +471,14 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PrinterName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string returnValue = this.ocx.get_PrinterName(index);
-            return returnValue;
+            return this.ocx.get_PrinterName(index);
         }
         
         public virtual bool SelectPrinterByName(string name) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelectPrinterByName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.SelectPrinterByName(name);
-            return returnValue;
+            return this.ocx.SelectPrinterByName(name);
         }
         
         /// <summary>
@@ -567,32 +544,28 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LoadDialog", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.LoadDialog();
-            return returnValue;
+            return this.ocx.LoadDialog();
         }
         
         public virtual bool ExifDelete(string name) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ExifDelete", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.ExifDelete(name);
-            return returnValue;
+            return this.ocx.ExifDelete(name);
         }
         
         public virtual bool ExifSetAttribute(string name, string value) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ExifSetAttribute", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.ExifSetAttribute(name, value);
-            return returnValue;
+            return this.ocx.ExifSetAttribute(name, value);
         }
         
         public virtual double RationalToReal(string value) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("RationalToReal", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            double returnValue = ((double)(this.ocx.RationalToReal(value)));
-            return returnValue;
+            return this.ocx.RationalToReal(value);
         }
         
         /// <summary>
@@ -603,8 +576,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ExifDateToString", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string returnValue = this.ocx.ExifDateToString(value);
-            return returnValue;
+            return this.ocx.ExifDateToString(value);
         }
         
         /// <summary>
@@ -614,8 +586,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ExifStringToDate", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            System.DateTime returnValue = this.ocx.ExifStringToDate(value);
-            return returnValue;
+            return this.ocx.ExifStringToDate(value);
         }
         
         /// <summary>
@@ -625,16 +596,14 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ExifAttributeName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string returnValue = this.ocx.ExifAttributeName(tag);
-            return returnValue;
+            return this.ocx.ExifAttributeName(tag);
         }
         
         public virtual int ExifDataCount(string name) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ExifDataCount", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.ExifDataCount(name);
-            return returnValue;
+            return this.ocx.ExifDataCount(name);
         }
         
         /// <summary>
@@ -645,8 +614,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ExifDataType", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.ExifDataType(name);
-            return returnValue;
+            return this.ocx.ExifDataType(name);
         }
         
         /// <summary>
@@ -664,16 +632,14 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SaveDialog", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.SaveDialog();
-            return returnValue;
+            return this.ocx.SaveDialog();
         }
         
         public virtual bool ResizeFit(int maxWidth, int maxHeight) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ResizeFit", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.ResizeFit(maxWidth, maxHeight);
-            return returnValue;
+            return this.ocx.ResizeFit(maxWidth, maxHeight);
         }
         
         public virtual void Redraw() {
@@ -708,8 +674,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_ColorCount", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.get_ColorCount(color);
-            return returnValue;
+            return this.ocx.get_ColorCount(color);
         }
         
         /// <summary>
@@ -755,32 +720,28 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_TwainDeviceName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string returnValue = this.ocx.get_TwainDeviceName(index);
-            return returnValue;
+            return this.ocx.get_TwainDeviceName(index);
         }
         
         public virtual bool SelectTwainDevice() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("SelectTwainDevice", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.SelectTwainDevice();
-            return returnValue;
+            return this.ocx.SelectTwainDevice();
         }
         
         public virtual bool get_TwainUnitsAllowed(csXImage.TxTwainUnits unitType) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_TwainUnitsAllowed", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.get_TwainUnitsAllowed(unitType);
-            return returnValue;
+            return this.ocx.get_TwainUnitsAllowed(unitType);
         }
         
         public virtual bool get_TwainPixelTypeAllowed(csXImage.TxPixelType pixType) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_TwainPixelTypeAllowed", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool returnValue = this.ocx.get_TwainPixelTypeAllowed(pixType);
-            return returnValue;
+            return this.ocx.get_TwainPixelTypeAllowed(pixType);
         }
         
         /// <summary>
@@ -808,8 +769,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_FFO_Keywords", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string returnValue = this.ocx.get_FFO_Keywords(index);
-            return returnValue;
+            return this.ocx.get_FFO_Keywords(index);
         }
         
         public virtual void set_FFO_Keywords(int index, string value) {
@@ -823,8 +783,7 @@ namespace AxcsXImage {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FFO_KeywordsAdd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int returnValue = this.ocx.FFO_KeywordsAdd(keyword);
-            return returnValue;
+            return this.ocx.FFO_KeywordsAdd(keyword);
         }
         
         public virtual void FFO_KeywordsDelete(int index) {

@@ -64,7 +64,7 @@ namespace AxcsXImage
 					throw new AxHost.InvalidActiveXStateException("TextFont", AxHost.ActiveXInvokeKind.PropertyGet);
 				// The native font comes back as a COM font and is turned into a managed Font on
 				// every read, so two reads give two separate Font objects.
-				return (System.Drawing.Font)AxHost.GetFontFromIFont(ocx.get_TextFont());
+				return AxHost.GetFontFromIFont(ocx.get_TextFont());
 			}
 			set
 			{
@@ -94,9 +94,8 @@ namespace AxcsXImage
 			{
 				if (ocx == null)
 					throw new AxHost.InvalidActiveXStateException("ColorFormat", AxHost.ActiveXInvokeKind.PropertySet);
-				// The round trip through Int32 matches the enum's underlying COM integer; a value
-				// outside the defined members is passed on to the native control unchecked.
-				ocx.ColorFormat = (csXImage.TxColorFormat)(System.Int32)value;
+				// A value outside the defined members is passed on to the native control unchecked.
+				ocx.ColorFormat = value;
 			}
 		}
 
@@ -180,7 +179,7 @@ namespace AxcsXImage
 				// The OLE colour is cast to uint because the native property is declared unsigned
 				// (see ComAliasName). Alpha is lost on the way: a half-transparent colour set here
 				// reads back opaque.
-				ocx.MergeTransparentColor = (uint)AxHost.GetOleColorFromColor(value);
+				ocx.MergeTransparentColor = AxHost.GetOleColorFromColor(value);
 			}
 		}
 
@@ -220,7 +219,7 @@ namespace AxcsXImage
 					throw new AxHost.InvalidActiveXStateException("MergeStyle", AxHost.ActiveXInvokeKind.PropertySet);
 				// As with ColorFormat, values are not range-checked here; whatever integer the
 				// enum holds reaches the native control.
-				ocx.MergeStyle = (csXImage.TxWMStyle)(System.Int32)value;
+				ocx.MergeStyle = value;
 			}
 		}
 
@@ -375,7 +374,7 @@ namespace AxcsXImage
 					throw new AxHost.InvalidActiveXStateException("PenColor", AxHost.ActiveXInvokeKind.PropertySet);
 				// Same colour conversion as MergeTransparentColor: the uint cast matches the
 				// unsigned native property, and the alpha channel is not carried over.
-				ocx.PenColor = (uint)AxHost.GetOleColorFromColor(value);
+				ocx.PenColor = AxHost.GetOleColorFromColor(value);
 			}
 		}
 
@@ -393,7 +392,7 @@ namespace AxcsXImage
 			{
 				if (ocx == null)
 					throw new AxHost.InvalidActiveXStateException("PenMode", AxHost.ActiveXInvokeKind.PropertySet);
-				ocx.PenMode = (csXImage.TxPenMode)(System.Int32)value;
+				ocx.PenMode = value;
 			}
 		}
 
@@ -429,7 +428,7 @@ namespace AxcsXImage
 			{
 				if (ocx == null)
 					throw new AxHost.InvalidActiveXStateException("PenStyle", AxHost.ActiveXInvokeKind.PropertySet);
-				ocx.PenStyle = (csXImage.TxPenStyle)(System.Int32)value;
+				ocx.PenStyle = value;
 			}
 		}
 
@@ -450,7 +449,7 @@ namespace AxcsXImage
 					throw new AxHost.InvalidActiveXStateException("BrushColor", AxHost.ActiveXInvokeKind.PropertySet);
 				// Brush colour is converted the same way as the pen colour; only the RGB part
 				// survives.
-				ocx.BrushColor = (uint)AxHost.GetOleColorFromColor(value);
+				ocx.BrushColor = AxHost.GetOleColorFromColor(value);
 			}
 		}
 
@@ -468,7 +467,7 @@ namespace AxcsXImage
 			{
 				if (ocx == null)
 					throw new AxHost.InvalidActiveXStateException("BrushStyle", AxHost.ActiveXInvokeKind.PropertySet);
-				ocx.BrushStyle = (csXImage.TxBrushStyle)(System.Int32)value;
+				ocx.BrushStyle = value;
 			}
 		}
 
@@ -490,7 +489,7 @@ namespace AxcsXImage
 					throw new AxHost.InvalidActiveXStateException("BGColor", AxHost.ActiveXInvokeKind.PropertySet);
 				// BGColor is hidden from the designer, but it is converted like the other colours
 				// and can still be set in code.
-				ocx.BGColor = (uint)AxHost.GetOleColorFromColor(value);
+				ocx.BGColor = AxHost.GetOleColorFromColor(value);
 			}
 		}
 
@@ -667,7 +666,7 @@ namespace AxcsXImage
 			{
 				if (ocx == null)
 					throw new AxHost.InvalidActiveXStateException("HelpType", AxHost.ActiveXInvokeKind.PropertySet);
-				ocx.HelpType = (csXImage.TxHelpType)(System.Int32)value;
+				ocx.HelpType = value;
 			}
 		}
 		
@@ -761,7 +760,7 @@ namespace AxcsXImage
 			{
 				if (ocx == null)
 					throw new AxHost.InvalidActiveXStateException("FloodFillStyle", AxHost.ActiveXInvokeKind.PropertySet);
-				ocx.FloodFillStyle = (csXImage.TxFloodFillStyle)(System.Int32)value;
+				ocx.FloodFillStyle = value;
 			}
 		}
 		
@@ -782,7 +781,7 @@ namespace AxcsXImage
 					throw new AxHost.InvalidActiveXStateException("FloodFillColor", AxHost.ActiveXInvokeKind.PropertySet);
 				// The flood fill colour uses the same OLE conversion, so the fill itself is always
 				// opaque whatever the Color's alpha.
-				ocx.FloodFillColor = (uint)AxHost.GetOleColorFromColor(value);
+				ocx.FloodFillColor = AxHost.GetOleColorFromColor(value);
 			}
 		}
 		

@@ -21,61 +21,47 @@ namespace AxcsXImage
         }
         
         public virtual void OnMouseMove(short shiftState, int x, int y) {
-            IImageBoxEvents_OnMouseMoveEvent e = 
-                new IImageBoxEvents_OnMouseMoveEvent(shiftState, x, y);
-            parent.RaiseOnOnMouseMove(parent, e);
+            parent.RaiseOnOnMouseMove(parent, new IImageBoxEvents_OnMouseMoveEvent(shiftState, x, y));
         }
         
         public virtual void OnMouseUp(short button, short shiftState, int x, int y) {
-            IImageBoxEvents_OnMouseUpEvent e = 
-                new IImageBoxEvents_OnMouseUpEvent(button, shiftState, x, y);
-            parent.RaiseOnOnMouseUp(parent, e);
+            parent.RaiseOnOnMouseUp(parent, new IImageBoxEvents_OnMouseUpEvent(button, shiftState, x, y));
         }
         
         public virtual void OnMouseDown(short button, short shiftState, int x, int y) {
-            IImageBoxEvents_OnMouseDownEvent e = 
-                new IImageBoxEvents_OnMouseDownEvent(button, shiftState, x, y);
-            parent.RaiseOnOnMouseDown(parent, e);
+            parent.RaiseOnOnMouseDown(parent, new IImageBoxEvents_OnMouseDownEvent(button, shiftState, x, y));
         }
         
         public virtual void OnClick() {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnOnClick(parent, e);
+            parent.RaiseOnOnClick(parent, new System.EventArgs());
         }
         
         public virtual void OnDblClick() {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnOnDblClick(parent, e);
+            parent.RaiseOnOnDblClick(parent, new System.EventArgs());
         }
         
         public virtual void OnScroll() {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnOnScroll(parent, e);
+            parent.RaiseOnOnScroll(parent, new System.EventArgs());
         }
         
         public virtual void OnAcquire() {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnOnAcquire(parent, e);
+            parent.RaiseOnOnAcquire(parent, new System.EventArgs());
         }
         
         public virtual void OnAcquireCancel() {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnOnAcquireCancel(parent, e);
+            parent.RaiseOnOnAcquireCancel(parent, new System.EventArgs());
         }
         
         public virtual void OnAcquireFinish() {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnOnAcquireFinish(parent, e);
+            parent.RaiseOnOnAcquireFinish(parent, new System.EventArgs());
         }
         
         public virtual void OnDragDrop() {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnOnDragDrop(parent, e);
+            parent.RaiseOnOnDragDrop(parent, new System.EventArgs());
         }
         
         public virtual void OnStartDragDrop() {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnOnStartDragDrop(parent, e);
+            parent.RaiseOnOnStartDragDrop(parent, new System.EventArgs());
         }
     }
     
@@ -169,8 +155,7 @@ namespace AxcsXImage
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_FFO_SuppCat", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = this.ocx.get_FFO_SuppCat(index);
-            return ret;
+            return this.ocx.get_FFO_SuppCat(index);
         }
         
         public virtual void set_FFO_SuppCat(int index, string value) {
@@ -184,8 +169,7 @@ namespace AxcsXImage
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("FFO_SuppCatAdd", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int ret = this.ocx.FFO_SuppCatAdd(cat);
-            return ret;
+            return this.ocx.FFO_SuppCatAdd(cat);
         }
         
         public virtual void FFO_SuppCatDelete(int index) {
@@ -234,8 +218,7 @@ namespace AxcsXImage
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PrintImage", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int ret = this.ocx.PrintImage();
-            return ret;
+            return this.ocx.PrintImage();
         }
         
         public virtual void CaptureWindow(int hWnd) {
@@ -256,8 +239,7 @@ namespace AxcsXImage
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PostImage", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = this.ocx.PostImage(uRL, fileName, formVarName, fileType);
-            return ret;
+            return this.ocx.PostImage(uRL, fileName, formVarName, fileType);
         }
         
         public virtual void AddFormVar(string name, string value) {
@@ -271,24 +253,21 @@ namespace AxcsXImage
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_ExifValueByIndex", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = this.ocx.get_ExifValueByIndex(index);
-            return ret;
+            return this.ocx.get_ExifValueByIndex(index);
         }
         
         public virtual string get_ExifValueByName(string name) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_ExifValueByName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = this.ocx.get_ExifValueByName(name);
-            return ret;
+            return this.ocx.get_ExifValueByName(name);
         }
         
         public virtual string get_ExifName(int index) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_ExifName", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            string ret = this.ocx.get_ExifName(index);
-            return ret;
+            return this.ocx.get_ExifName(index);
         }
         
         public virtual void ExifClear() {
@@ -316,48 +295,42 @@ namespace AxcsXImage
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_TextWidth", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int ret = this.ocx.get_TextWidth(textString);
-            return ret;
+            return this.ocx.get_TextWidth(textString);
         }
         
         public virtual int get_TextHeight(string textString) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_TextHeight", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int ret = this.ocx.get_TextHeight(textString);
-            return ret;
+            return this.ocx.get_TextHeight(textString);
         }
         
         public virtual bool AutoScale() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("AutoScale", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = this.ocx.AutoScale();
-            return ret;
+            return this.ocx.AutoScale();
         }
         
         public virtual bool IsRightToLeft() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("IsRightToLeft", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = this.ocx.IsRightToLeft();
-            return ret;
+            return this.ocx.IsRightToLeft();
         }
         
         public virtual bool UseRightToLeftReading() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UseRightToLeftReading", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = this.ocx.UseRightToLeftReading();
-            return ret;
+            return this.ocx.UseRightToLeftReading();
         }
         
         public virtual bool UseRightToLeftScrollBar() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("UseRightToLeftScrollBar", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            bool ret = this.ocx.UseRightToLeftScrollBar();
-            return ret;
+            return this.ocx.UseRightToLeftScrollBar();
         }
         
         public virtual void SetSubComponent(bool isSubComponent) {
@@ -385,10 +358,7 @@ namespace AxcsXImage
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("get_PixelColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            uint ret = ((uint)(this.ocx.get_PixelColor(x, y)));
-            System.Drawing.Color ret2;
-            ret2 = ((System.Drawing.Color)(System.Windows.Forms.AxHost.GetColorFromOleColor(((uint)(ret)))));
-            return ((System.Drawing.Color)(ret2));
+            return System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.get_PixelColor(x, y));
         }
         
         public virtual void set_PixelColor(int x, int y, uint value) {
@@ -577,8 +547,7 @@ namespace AxcsXImage
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("WriteBinary", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            object ret = this.ocx.WriteBinary(format);
-            return ret;
+            return this.ocx.WriteBinary(format);
         }
         
         public virtual void ReadBinary(csXImage.TxGraphicsFormat format, object oLEInput) {
@@ -676,16 +645,14 @@ namespace AxcsXImage
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("NewFileSize", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int ret = this.ocx.NewFileSize(format);
-            return ret;
+            return this.ocx.NewFileSize(format);
         }
         
         public virtual int DrawTextBiDiModeFlagsReadingOnly() {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("DrawTextBiDiModeFlagsReadingOnly", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            int ret = this.ocx.DrawTextBiDiModeFlagsReadingOnly();
-            return ret;
+            return this.ocx.DrawTextBiDiModeFlagsReadingOnly();
         }
         
         public virtual void InitiateAction() {
