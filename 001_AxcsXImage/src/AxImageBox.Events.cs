@@ -427,13 +427,13 @@ public partial class AxImageBox : AxHost
 		/// The argument is passed as object so that any OLE variant the control accepts can be
 		/// handed through. No conversion is done here.
 		/// </summary>
-		public virtual int ImageCountBinary2(object oLEInput)
+		public virtual int ImageCountBinary2(object oleInput)
 		{
 			if (this.ocx == null)
 			{
 				throw new AxHost.InvalidActiveXStateException("ImageCountBinary2", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			return this.ocx.ImageCountBinary2(oLEInput);
+			return this.ocx.ImageCountBinary2(oleInput);
 		}
 
 		public virtual void NewAlpha(int value)
@@ -595,13 +595,13 @@ public partial class AxImageBox : AxHost
 			return this.ocx.OpenPDFDialog();
 		}
 
-		public virtual void OpenPDFFromURL(string uRL)
+		public virtual void OpenPDFFromURL(string url)
 		{
 			if (this.ocx == null)
 			{
 				throw new AxHost.InvalidActiveXStateException("OpenPDFFromURL", AxHost.ActiveXInvokeKind.MethodInvoke);
 			}
-			this.ocx.OpenPDFFromURL(uRL);
+			this.ocx.OpenPDFFromURL(url);
 		}
 
 		public virtual void ColorReplace(uint oldColor, uint newColor)

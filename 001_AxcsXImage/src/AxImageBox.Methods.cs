@@ -195,14 +195,14 @@ namespace AxcsXImage {
         }
         
         /// <summary>
-        /// oLEInput is typed as object so it crosses to COM as a VARIANT. What it must hold is
+        /// oleInput is typed as object so it crosses to COM as a VARIANT. What it must hold is
         /// decided by the control, not by this wrapper.
         /// </summary>
-        public virtual void ReadBinary2(object oLEInput) {
+        public virtual void ReadBinary2(object oleInput) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ReadBinary2", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.ReadBinary2(oLEInput);
+            this.ocx.ReadBinary2(oleInput);
         }
         
         public virtual void ClearICCProfile() {
@@ -223,11 +223,11 @@ namespace AxcsXImage {
         /// The data crosses as a VARIANT in the same way as ReadBinary2, and format states how the
         /// control should read it.
         /// </summary>
-        public virtual int ImageCountBinary(csXImage.TxGraphicsFormat format, object oLEInput) {
+        public virtual int ImageCountBinary(csXImage.TxGraphicsFormat format, object oleInput) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ImageCountBinary", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return this.ocx.ImageCountBinary(format, oLEInput);
+            return this.ocx.ImageCountBinary(format, oleInput);
         }
         
         public virtual bool get_TwainFileFormatAllowed(csXImage.TxTwainFileFormat fileType) {
@@ -302,11 +302,11 @@ namespace AxcsXImage {
         /// The VARIANT result is handed back untouched, as an object whose contents the caller must
         /// interpret.
         /// </summary>
-        public virtual object CopyBinaryFromURL(string uRL) {
+        public virtual object CopyBinaryFromURL(string url) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("CopyBinaryFromURL", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return this.ocx.CopyBinaryFromURL(uRL);
+            return this.ocx.CopyBinaryFromURL(url);
         }
         
         /// <summary>

@@ -235,11 +235,11 @@ namespace AxcsXImage
             this.ocx.CaptureScreen();
         }
         
-        public virtual bool PostImage(string uRL, string fileName, string formVarName, csXImage.TxGraphicsFormat fileType) {
+        public virtual bool PostImage(string url, string fileName, string formVarName, csXImage.TxGraphicsFormat fileType) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("PostImage", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return this.ocx.PostImage(uRL, fileName, formVarName, fileType);
+            return this.ocx.PostImage(url, fileName, formVarName, fileType);
         }
         
         public virtual void AddFormVar(string name, string value) {
@@ -550,11 +550,11 @@ namespace AxcsXImage
             return this.ocx.WriteBinary(format);
         }
         
-        public virtual void ReadBinary(csXImage.TxGraphicsFormat format, object oLEInput) {
+        public virtual void ReadBinary(csXImage.TxGraphicsFormat format, object oleInput) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ReadBinary", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.ReadBinary(format, oLEInput);
+            this.ocx.ReadBinary(format, oleInput);
         }
         
         public virtual void DrawText(int x, int y, string textString) {
@@ -627,11 +627,11 @@ namespace AxcsXImage
             this.ocx.ResizeImage(newWidth, newHeight);
         }
         
-        public virtual void LoadFromURL(string uRL) {
+        public virtual void LoadFromURL(string url) {
             if ((this.ocx == null)) {
                 throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("LoadFromURL", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            this.ocx.LoadFromURL(uRL);
+            this.ocx.LoadFromURL(url);
         }
         
         public virtual void NewImage(int newWidth, int newHeight) {
