@@ -10,7 +10,7 @@ namespace csXImage
     /// declares. Moving, inserting or deleting a member shifts every later slot and makes calls
     /// land on the wrong native method.
     /// </summary>
-    [ComImport, Guid("62E57FC1-1CCD-11D7-8344-00C1261173F0"), TypeLibType((short) 0x1040)]
+    [ComImport, Guid("62E57FC1-1CCD-11D7-8344-00C1261173F0"), TypeLibType(TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FDual)]
     public interface IImageBox
     {
         /// <summary>
@@ -123,17 +123,17 @@ namespace csXImage
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x5e)]
         void GetSelectionCoords(out int X1, out int Y1, out int X2, out int Y2);
         /// <summary>
-        /// TypeLibFunc 0x400 marks an indexed property accessor. The get and set forms below share
+        /// FNonBrowsable marks an indexed property accessor. The get and set forms below share
         /// DispId 0x73 and take the index as their first argument, so the pair must stay adjacent.
         /// </summary>
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x73), TypeLibFunc((short) 0x400)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x73), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         [return: MarshalAs(UnmanagedType.BStr)]
         string get_FFO_Keywords([In] int Index);
         /// <summary>
         /// Setter for the keyword at the given index; the value follows the index in the argument
         /// list.
         /// </summary>
-        [TypeLibFunc((short) 0x400), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x73)]
+        [TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x73)]
         void set_FFO_Keywords([In] int Index, [In, MarshalAs(UnmanagedType.BStr)] string Value);
         /// <summary>
         /// Returns an int from the control for the keyword just added.
@@ -152,10 +152,10 @@ namespace csXImage
         /// <summary>
         /// Indexed accessor pair sharing DispId 0x79, in the same shape as the keyword pair above.
         /// </summary>
-        [DispId(0x79), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400)]
+        [DispId(0x79), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         [return: MarshalAs(UnmanagedType.BStr)]
         string get_FFO_SuppCat([In] int Index);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400), DispId(0x79)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), DispId(0x79)]
         void set_FFO_SuppCat([In] int Index, [In, MarshalAs(UnmanagedType.BStr)] string Value);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x7b)]
         int FFO_SuppCatAdd([In, MarshalAs(UnmanagedType.BStr)] string Cat);
@@ -191,13 +191,13 @@ namespace csXImage
         /// The Exif getters are indexed read-only accessors: each has its own DispId and no setter
         /// is declared.
         /// </summary>
-        [TypeLibFunc((short) 0x400), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x9b)]
+        [TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x9b)]
         [return: MarshalAs(UnmanagedType.BStr)]
         string get_ExifValueByIndex([In] int Index);
-        [TypeLibFunc((short) 0x400), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x9c)]
+        [TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x9c)]
         [return: MarshalAs(UnmanagedType.BStr)]
         string get_ExifValueByName([In, MarshalAs(UnmanagedType.BStr)] string Name);
-        [DispId(0x9d), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400)]
+        [DispId(0x9d), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         [return: MarshalAs(UnmanagedType.BStr)]
         string get_ExifName([In] int Index);
         [DispId(0x9e), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -210,9 +210,9 @@ namespace csXImage
         /// TextWidth and TextHeight take the text to measure as their index argument, in the same
         /// shape as an indexed read-only property.
         /// </summary>
-        [TypeLibFunc((short) 0x400), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0xa5)]
+        [TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0xa5)]
         int get_TextWidth([In, MarshalAs(UnmanagedType.BStr)] string TextString);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400), DispId(0xa6)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), DispId(0xa6)]
         int get_TextHeight([In, MarshalAs(UnmanagedType.BStr)] string TextString);
         [DispId(0xa9), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         bool AutoScale();
@@ -220,7 +220,7 @@ namespace csXImage
         void OverwriteMetaData([In, MarshalAs(UnmanagedType.BStr)] string FileName);
         [DispId(0xaf), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         void Acquire();
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0xb1), TypeLibFunc((short) 0x400)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0xb1), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         [return: MarshalAs(UnmanagedType.BStr)]
         string get_TwainDeviceName([In] int Index);
         [DispId(180), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -240,7 +240,7 @@ namespace csXImage
         /// OLE_COLOR travels as a uint; ComAliasName keeps the type library's color type name for
         /// tools that read the metadata.
         /// </summary>
-        [TypeLibFunc((short) 0x400), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(270)]
+        [TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(270)]
         int get_ColorCount([In, ComAliasName("stdole.OLE_COLOR")] uint Color);
         [DispId(0x10f), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         void AddToPDF([In] int Page);
@@ -264,7 +264,7 @@ namespace csXImage
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x11a)]
         void AddCursor([In] short Index, [MarshalAs(UnmanagedType.BStr), In] string FileName);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x11f), TypeLibFunc((short) 0x400)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x11f), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         [return: MarshalAs(UnmanagedType.BStr)]
         string get_PrinterName([In] int Index);
         [DispId(0x120), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
@@ -326,10 +326,10 @@ namespace csXImage
         /// PaletteEntry is an indexed property whose get and set share DispId 0x15d and exchange
         /// OLE_COLOR values as uint.
         /// </summary>
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x15d), TypeLibFunc((short) 0x400)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x15d), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         [return: ComAliasName("stdole.OLE_COLOR")]
         uint get_PaletteEntry([In] int Index);
-        [DispId(0x15d), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400)]
+        [DispId(0x15d), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         void set_PaletteEntry([In] int Index, [In, ComAliasName("stdole.OLE_COLOR")] uint Value);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x15f)]
         int ColorIndex([In, ComAliasName("stdole.OLE_COLOR")] uint Color);
@@ -346,10 +346,10 @@ namespace csXImage
         /// PixelArray is an indexed property by row that exchanges a VARIANT; the getter and setter
         /// share DispId 0x163.
         /// </summary>
-        [DispId(0x163), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400)]
+        [DispId(0x163), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         [return: MarshalAs(UnmanagedType.Struct)]
         object get_PixelArray([In] int Row);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400), DispId(0x163)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), DispId(0x163)]
         void set_PixelArray([In] int Row, [MarshalAs(UnmanagedType.Struct), In] object Value);
         [DispId(0x166), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         void Despeckle();
@@ -362,10 +362,10 @@ namespace csXImage
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x171)]
         bool WritePDFDialog();
         /// <summary>
-        /// This method carries TypeLibFunc 0x40, not the 0x400 used on the indexed accessors, so it
+        /// This method carries FHidden, not the FNonBrowsable used on the indexed accessors, so it
         /// keeps a plain method shape.
         /// </summary>
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x173), TypeLibFunc((short) 0x40)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x173), TypeLibFunc(TypeLibFuncFlags.FHidden)]
         [return: ComAliasName("stdole.OLE_COLOR")]
         uint GetPixelColor([In] int X, [In] int Y);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x17a)]
@@ -383,10 +383,10 @@ namespace csXImage
         /// Indexed accessor pair for FFO_Scene sharing DispId 0x18d, in the same shape as the
         /// keyword pair.
         /// </summary>
-        [DispId(0x18d), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400)]
+        [DispId(0x18d), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         [return: MarshalAs(UnmanagedType.BStr)]
         string get_FFO_Scene([In] int Index);
-        [TypeLibFunc((short) 0x400), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x18d)]
+        [TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x18d)]
         void set_FFO_Scene([In] int Index, [In, MarshalAs(UnmanagedType.BStr)] string Value);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x18f)]
         int FFO_SceneAdd([In, MarshalAs(UnmanagedType.BStr)] string Scene);
@@ -399,10 +399,10 @@ namespace csXImage
         /// <summary>
         /// Indexed accessor pair for FFO_SubjectCode sharing DispId 0x193.
         /// </summary>
-        [TypeLibFunc((short) 0x400), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x193)]
+        [TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x193)]
         [return: MarshalAs(UnmanagedType.BStr)]
         string get_FFO_SubjectCode([In] int Index);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400), DispId(0x193)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), DispId(0x193)]
         void set_FFO_SubjectCode([In] int Index, [In, MarshalAs(UnmanagedType.BStr)] string Value);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x195)]
         int FFO_SubjectCodeAdd([In, MarshalAs(UnmanagedType.BStr)] string Code);
@@ -439,7 +439,7 @@ namespace csXImage
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x1bb)]
         void ReadBinary2([In, MarshalAs(UnmanagedType.Struct)] object OLEInput);
-        [TypeLibFunc((short) 0x400), DispId(0x1c6), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
+        [TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), DispId(0x1c6), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         double get_TwainResAllowedValue([In] int Index);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x1c8)]
         void UnloadTwainDevice();
@@ -459,9 +459,9 @@ namespace csXImage
         /// AlphaPixel is an indexed property over X and Y; the setter takes the value after both
         /// coordinates and shares DispId 0x1cd.
         /// </summary>
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400), DispId(0x1cd)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable), DispId(0x1cd)]
         int get_AlphaPixel([In] int X, [In] int Y);
-        [DispId(0x1cd), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400)]
+        [DispId(0x1cd), MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         void set_AlphaPixel([In] int X, [In] int Y, [In] int Value);
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), DispId(0x1ce)]
         void AlphaText([In] int X, [In] int Y, [MarshalAs(UnmanagedType.BStr), In] string TextString);
@@ -1296,16 +1296,16 @@ namespace csXImage
         [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime)]
         [return: MarshalAs(UnmanagedType.Struct)]
         object WriteBinary([In] TxGraphicsFormat Format);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         [return: ComAliasName("stdole.OLE_COLOR")]
         uint get_PixelColor([In] int X, [In] int Y);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         bool get_TwainFileFormatAllowed([In] TxTwainFileFormat FileType);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         bool get_TwainPixelTypeAllowed([In] TxPixelType PixType);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         bool get_TwainUnitsAllowed([In] TxTwainUnits UnitType);
-        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc((short) 0x400)]
+        [MethodImpl(MethodImplOptions.InternalCall, MethodCodeType=MethodCodeType.Runtime), TypeLibFunc(TypeLibFuncFlags.FNonBrowsable)]
         void set_PixelColor([In] int X, [In] int Y, [In, ComAliasName("stdole.OLE_COLOR")] uint Value);
     }
 }

@@ -10,13 +10,12 @@ namespace csXImage
 {
 
     /// <summary>
-    /// Declares the control's outgoing event interface as dispatch-only (InterfaceType 2 is
-    /// InterfaceIsIDispatch). The control therefore raises each event through IDispatch::Invoke by
-    /// DispId, not by vtable slot.
+    /// Declares the control's outgoing event interface as dispatch-only. The control therefore
+    /// raises each event through IDispatch::Invoke by DispId, not by vtable slot.
     /// </summary>
-    [TypeLibType(((short)(4096)))]
+    [TypeLibType(TypeLibTypeFlags.FDispatchable)]
     [Guid("26DA3B88-4A3A-4E9A-9312-359EED650C67")]
-    [InterfaceType(((short)(2)))]
+    [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
     [ComImport()]
     public interface IImageBoxEvents
     {
@@ -218,7 +217,7 @@ namespace csXImage
         private void Init()
         {
             System.Runtime.InteropServices.ComTypes.IConnectionPoint connectionPoint = null;
-            Guid interfaceId = new Guid(new byte[] { 136, 59, 218, 38, 58, 74, 154, 78, 147, 18, 53, 158, 237, 101, 12, 103 });
+            Guid interfaceId = typeof(IImageBoxEvents).GUID;
             // The ComTypes declaration turns a failed HRESULT into an exception. In that case
             // m_ConnectionPoint stays null, the calling add_ advises nothing, and the next add_
             // runs Init again.
@@ -252,13 +251,13 @@ namespace csXImage
                 // sink never enters the list and the lock is still released.
                 csXImage.IImageBoxEvents_SinkHelper sinkHelper = new csXImage.IImageBoxEvents_SinkHelper();
                 int cookie;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 // The cookie is the only handle remove_ has for calling Unadvise on this sink.
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnMouseMoveDelegate = handler;
                 // The list keeps the sink reachable from managed code and is what remove_
                 // searches. Its order is the order of subscription.
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -353,10 +352,10 @@ namespace csXImage
                 }
                 csXImage.IImageBoxEvents_SinkHelper sinkHelper = new csXImage.IImageBoxEvents_SinkHelper();
                 int cookie;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnMouseUpDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -429,10 +428,10 @@ namespace csXImage
                 }
                 csXImage.IImageBoxEvents_SinkHelper sinkHelper = new csXImage.IImageBoxEvents_SinkHelper();
                 int cookie;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnMouseDownDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -505,10 +504,10 @@ namespace csXImage
                 }
                 csXImage.IImageBoxEvents_SinkHelper sinkHelper = new csXImage.IImageBoxEvents_SinkHelper();
                 int cookie;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnClickDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -577,10 +576,10 @@ namespace csXImage
                 }
                 csXImage.IImageBoxEvents_SinkHelper sinkHelper = new csXImage.IImageBoxEvents_SinkHelper();
                 int cookie;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnDblClickDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -647,10 +646,10 @@ namespace csXImage
                 }
                 csXImage.IImageBoxEvents_SinkHelper sinkHelper = new csXImage.IImageBoxEvents_SinkHelper();
                 int cookie;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnScrollDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -721,10 +720,10 @@ namespace csXImage
                 }
                 csXImage.IImageBoxEvents_SinkHelper sinkHelper = new csXImage.IImageBoxEvents_SinkHelper();
                 int cookie;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnAcquireDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -793,10 +792,10 @@ namespace csXImage
                 }
                 csXImage.IImageBoxEvents_SinkHelper sinkHelper = new csXImage.IImageBoxEvents_SinkHelper();
                 int cookie;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnAcquireCancelDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -863,10 +862,10 @@ namespace csXImage
                 }
                 csXImage.IImageBoxEvents_SinkHelper sinkHelper = new csXImage.IImageBoxEvents_SinkHelper();
                 int cookie;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnAcquireFinishDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -933,10 +932,10 @@ namespace csXImage
                 }
                 csXImage.IImageBoxEvents_SinkHelper sinkHelper = new csXImage.IImageBoxEvents_SinkHelper();
                 int cookie;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnDragDropDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
@@ -1003,10 +1002,10 @@ namespace csXImage
                 }
                 csXImage.IImageBoxEvents_SinkHelper sinkHelper = new csXImage.IImageBoxEvents_SinkHelper();
                 int cookie;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out cookie);
+                this.m_ConnectionPoint.Advise(sinkHelper, out cookie);
                 sinkHelper.m_dwCookie = cookie;
                 sinkHelper.m_OnStartDragDropDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally
             {
