@@ -396,7 +396,7 @@ Public Class LUMIXControl
                             End If
                             ' The bytes go to the UI thread through ReportProgress, so the image
                             ' is decoded and shown on the control's thread.
-                            worker.ReportProgress(0, CType(datei, Object))
+                            worker.ReportProgress(0, datei)
                         End If
                     End If
                 End If
